@@ -13,6 +13,8 @@ Module server1
         Try
             s1Process = Process.Start(Form1.s1Path, Form1.s1Mod)
 
+            ' Exited is raised on the main window's thread, where Form1 is the shown window.
+            s1Process.SynchronizingObject = Form1
             ' Without this the Exited event never fires, so a crashed server would not be
             ' restarted.
             s1Process.EnableRaisingEvents = True
@@ -36,6 +38,8 @@ Module server1
 
     Public Sub server1_stop()
         ' This needs a successful server1_start first, because s1Process is Nothing until then.
+        ' Detached first, so that a stopped server is not taken for a crashed one and restarted.
+        RemoveHandler s1Process.Exited, AddressOf s1Exited
         s1Process.Kill()
 
         Form1.s1Btn.Text = Form1.sBtnStateOff
@@ -54,7 +58,7 @@ Module server1
         Form1.ServerOff()
 
         'Disregard exited event 
-        If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or Form1.FORCED_CLOSE Then
+        If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or resSender.ExitCode = Form1.FORCED_CLOSE Then
             Exit Sub
         End If
 
@@ -78,6 +82,7 @@ Module server2
         Try
             s2Process = Process.Start(Form1.s2Path, Form1.s2Mod)
 
+            s2Process.SynchronizingObject = Form1
             s2Process.EnableRaisingEvents = True
 
             AddHandler s2Process.Exited, AddressOf s2Exited
@@ -94,6 +99,7 @@ Module server2
     End Sub
 
     Public Sub server2_stop()
+        RemoveHandler s2Process.Exited, AddressOf s2Exited
         s2Process.Kill()
 
         Form1.s2Btn.Text = Form1.sBtnStateOff
@@ -110,7 +116,7 @@ Module server2
         Form1.ServerOff()
 
         'Disregard exited event 
-        If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or Form1.FORCED_CLOSE Then
+        If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or resSender.ExitCode = Form1.FORCED_CLOSE Then
             Exit Sub
         End If
 
@@ -131,6 +137,7 @@ Module server3
         Try
             s3Process = Process.Start(Form1.s3Path, Form1.s3Mod)
 
+            s3Process.SynchronizingObject = Form1
             s3Process.EnableRaisingEvents = True
 
             AddHandler s3Process.Exited, AddressOf s3Exited
@@ -146,6 +153,7 @@ Module server3
     End Sub
 
     Public Sub server3_stop()
+        RemoveHandler s3Process.Exited, AddressOf s3Exited
         s3Process.Kill()
 
         Form1.s3Btn.Text = Form1.sBtnStateOff
@@ -162,7 +170,7 @@ Module server3
         Form1.ServerOff()
 
         'Disregard exited event 
-        If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or Form1.FORCED_CLOSE Then
+        If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or resSender.ExitCode = Form1.FORCED_CLOSE Then
             Exit Sub
         End If
 
@@ -196,6 +204,7 @@ Module sixupdate
             ' SixUpdateProcess.
             SixUpdateProcess = Process.Start(spath, sMod)
 
+            SixUpdateProcess.SynchronizingObject = Form1
             SixUpdateProcess.EnableRaisingEvents = True
 
 
@@ -210,7 +219,7 @@ Module sixupdate
         Dim resSender As Process = DirectCast(sender, Process)
 
         'Detects if the process returned the successful close exit code
-        If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or Form1.FORCED_CLOSE Then
+        If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or resSender.ExitCode = Form1.FORCED_CLOSE Then
             MsgBox("Six updater has exited successfully")
         End If
     End Sub

@@ -80,8 +80,8 @@ Partial Class Form1
         '
         'ServerListBindingSource
         '
-        Me.ServerListBindingSource.DataMember = "ServerList"
         Me.ServerListBindingSource.DataSource = Me.Database1DataSet1BindingSource
+        Me.ServerListBindingSource.DataMember = "ServerList"
         '
         'Database1DataSet1BindingSource
         '
@@ -106,8 +106,8 @@ Partial Class Form1
         '
         'ServerListBindingSource1
         '
-        Me.ServerListBindingSource1.DataMember = "ServerList"
         Me.ServerListBindingSource1.DataSource = Me.Database1DataSet1BindingSource
+        Me.ServerListBindingSource1.DataMember = "ServerList"
         '
         'comboServer3
         '
@@ -122,8 +122,8 @@ Partial Class Form1
         '
         'ServerListBindingSource2
         '
-        Me.ServerListBindingSource2.DataMember = "ServerList"
         Me.ServerListBindingSource2.DataSource = Me.Database1DataSet1BindingSource
+        Me.ServerListBindingSource2.DataMember = "ServerList"
         '
         's1Btn
         '

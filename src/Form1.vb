@@ -78,10 +78,11 @@ Public Class Form1
         Dim s1Adapter As New Database1DataSet1TableAdapters.ServerListTableAdapter()
 
         Dim s1Data As Database1DataSet1.ServerListDataTable = s1Adapter.GetData()
-        ' Reads a fresh copy of ServerList from the database, not the bound dataset. First throws
-        ' InvalidOperationException when no row has the selected ServerID, for example when the
-        ' list is empty. Each First call reruns the query.
+        ' Reads a fresh copy of ServerList from the database, not the bound dataset. When no row has
+        ' the selected ServerID, for example when the list is empty, nothing is loaded. Each First
+        ' call reruns the query.
         Dim s1Row = From s As Database1DataSet1.ServerListRow In s1Data Where s.ServerID = comboServer1.SelectedValue Select s
+        If Not s1Row.Any Then Exit Sub
         s1Name = s1Row.First.ServerName.ToString
         s1Mod = s1Row.First.ServerMod.ToString
         s1Path = s1Row.First.ServerPath.ToString
@@ -92,6 +93,7 @@ Public Class Form1
 
         Dim s2Data As Database1DataSet1.ServerListDataTable = s2Adapter.GetData()
         Dim s2Row = From s As Database1DataSet1.ServerListRow In s2Data Where s.ServerID = comboServer2.SelectedValue Select s
+        If Not s2Row.Any Then Exit Sub
         s2Name = s2Row.First.ServerName.ToString
         s2Mod = s2Row.First.ServerMod.ToString
         s2Path = s2Row.First.ServerPath.ToString
@@ -102,6 +104,7 @@ Public Class Form1
 
         Dim s3Data As Database1DataSet1.ServerListDataTable = s3Adapter.GetData()
         Dim s3Row = From s As Database1DataSet1.ServerListRow In s3Data Where s.ServerID = comboServer3.SelectedValue Select s
+        If Not s3Row.Any Then Exit Sub
         s3Name = s3Row.First.ServerName.ToString
         s3Mod = s3Row.First.ServerMod.ToString
         s3Path = s3Row.First.ServerPath.ToString
@@ -159,15 +162,17 @@ Public Class Form1
         Dim response As Object
         response = MsgBox("Closing application will shut down ALL running servers, are you sure?", MsgBoxStyle.YesNo)
         If response = MsgBoxResult.Yes Then
-            ' One exception ends this sequence, so later servers are not asked to stop. The form
-            ' still closes after the message.
-            Try
-                server1.server1_stop()
-                server2.server2_stop()
-                server3.server3_stop()
-            Catch ex As Exception
-                MsgBox("Servers off, exiting...")
-            End Try
+            ' Each server is stopped in its own Try, so one that is not running does not keep the
+            ' others running. The form still closes after the message.
+            Dim notRunning As Boolean = False
+            For Each serverStop As Action In New Action() {AddressOf server1.server1_stop, AddressOf server2.server2_stop, AddressOf server3.server3_stop}
+                Try
+                    serverStop()
+                Catch ex As Exception
+                    notRunning = True
+                End Try
+            Next
+            If notRunning Then MsgBox("Servers off, exiting...")
         Else
             ' Cancelling keeps the form open and leaves every server running.
             e.Cancel = True

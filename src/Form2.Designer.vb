@@ -181,6 +181,7 @@ Partial Class Form2
         '
         'ServerListDataGridView
         '
+        Me.ServerListDataGridView.AllowUserToAddRows = False
         Me.ServerListDataGridView.AutoGenerateColumns = False
         Me.ServerListDataGridView.BackgroundColor = System.Drawing.Color.White
         Me.ServerListDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

@@ -19,7 +19,7 @@ Public Class Form3
         SmtpMail.Port = 587
 
         ProgressBar1.Value = 18
-        SmtpMail.Host = "smtp.gmail.com"
+        SmtpMail.Host = My.Settings.SmtpHost
 
         ProgressBar1.Value = 25
         SmtpMail.EnableSsl = True
