@@ -39,8 +39,7 @@ Public Class ManagementTests
 
     <Test>
     Public Sub ServerManagementIsRefusedWhileASlotRuns()
-        UseDatabase({"Sleeper", "/bin/sleep", "30"})
-        Dim main = ShowForm1()
+        Dim main = ShowWithSleeper()
         main.s1Btn.PerformClick()
 
         Dim opened As Boolean = False

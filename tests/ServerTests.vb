@@ -1,11 +1,6 @@
 Public Class ServerTests
     Inherits ProgramTest
 
-    Private Function ShowWithSleeper() As Form1
-        UseDatabase({"Sleeper", "/bin/sleep", "30"})
-        Return ShowForm1()
-    End Function
-
     Private Shared Function CommandLine(ByVal server As Process) As String
         Return IO.File.ReadAllText("/proc/" & server.Id & "/cmdline").Replace(ChrW(0), " ").Trim()
     End Function

@@ -67,6 +67,14 @@ Public MustInherit Class ProgramTest
         Return Forms.Form1
     End Function
 
+    ''' <summary>
+    ''' The main window on a database holding one config, "Sleeper", that runs sleep 30.
+    ''' </summary>
+    Protected Function ShowWithSleeper() As Form1
+        UseDatabase({"Sleeper", "/bin/sleep", "30"})
+        Return ShowForm1()
+    End Function
+
     Protected Shared Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 10)
         Dim until = DateTime.Now.AddSeconds(seconds)
         Do Until condition() OrElse DateTime.Now > until
