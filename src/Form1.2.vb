@@ -59,6 +59,7 @@ Module server1
 
         'Disregard exited event 
         If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or resSender.ExitCode = Form1.FORCED_CLOSE Then
+            resSender.Close()
             Exit Sub
         End If
 
@@ -117,6 +118,7 @@ Module server2
 
         'Disregard exited event 
         If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or resSender.ExitCode = Form1.FORCED_CLOSE Then
+            resSender.Close()
             Exit Sub
         End If
 
@@ -171,6 +173,7 @@ Module server3
 
         'Disregard exited event 
         If resSender.ExitCode = Form1.SUCCESSFUL_CLOSE Or resSender.ExitCode = Form1.FORCED_CLOSE Then
+            resSender.Close()
             Exit Sub
         End If
 
@@ -231,16 +234,16 @@ Module TimerControl
         Form1.Timer1.Interval = 5000
         Form1.Timer1.Enabled = True
 
-        ' Every call adds another handler, so a second activation shows the message twice per
-        ' tick.
+        ' Removed first, so a second activation does not add a second handler.
+        RemoveHandler Form1.Timer1.Tick, AddressOf OnTimerEvent
         AddHandler Form1.Timer1.Tick, AddressOf OnTimerEvent
 
 
     End Sub
 
     Public Sub OnTimerEvent(ByVal source As Object, ByVal e As EventArgs)
-        MsgBox("5 SECOND DELAY!!!")
-        ' Disabling after the first tick makes the timer one-shot.
+        ' Disabling before the modal message box makes the timer one-shot.
         Form1.Timer1.Enabled = False
+        MsgBox("5 SECOND DELAY!!!")
     End Sub
 End Module

@@ -68,6 +68,9 @@ Public Class Form1
         ' ClearBeforeFill is set in the designer, so this replaces the ServerList rows rather than
         ' appending to them. All three combo boxes share this table and rebind to the new rows.
         Me.ServerListTableAdapter.Fill(Me.Database1DataSet1.ServerList)
+        If w < comboServer1.Items.Count Then comboServer1.SelectedIndex = w
+        If x < comboServer2.Items.Count Then comboServer2.SelectedIndex = x
+        If y < comboServer3.Items.Count Then comboServer3.SelectedIndex = y
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles s1Btn.Click

@@ -11,11 +11,11 @@ Public Class Form3
         ' The progress values below are fixed steps that show how far the handler got. No work is
         ' measured by them.
         Dim SmtpMail As New SmtpClient
-        Dim MailMsg As New MailMessage
+        Dim MailMsg As MailMessage
 
         'Update progress bar
         ProgressBar1.Value = 10
-        SmtpMail.Credentials = New System.Net.NetworkCredential("bugreports@mail.example", "YOUR_SMTP_PASSWORD")
+        SmtpMail.Credentials = New System.Net.NetworkCredential("bugreports@mail.example", My.Settings.SmtpPassword)
         SmtpMail.Port = 587
 
         ProgressBar1.Value = 18
@@ -42,9 +42,17 @@ Public Class Form3
         MailMsg.Body = TextBox1.Text
 
         ProgressBar1.Value = 95
-        ' Send blocks the form until the server replies. If it throws, the bar stays at 95 and no
-        ' thank-you appears.
-        SmtpMail.Send(MailMsg)
+        ' Send blocks the form until the server replies. If it fails, the bar stays at 95 and the
+        ' user is told that the report was not sent.
+        Try
+            SmtpMail.Send(MailMsg)
+        Catch ex As Exception
+            MsgBox("Unable to send error report, please try again later")
+            Exit Sub
+        Finally
+            MailMsg.Dispose()
+            SmtpMail.Dispose()
+        End Try
 
         ProgressBar1.Value = 100
         MsgBox("Error report sent, thank you for your time!")

@@ -35,6 +35,25 @@ Public Class BugReportTests
             Next
         Finally
             mailServer.Kill()
+            mailServer.WaitForExit()
         End Try
+    End Sub
+
+    <Test>
+    Public Sub SendReportSaysSoWhenTheMailCannotBeSent()
+        WindowsApplication1.My.MySettings.Default("SmtpHost") = "localhost"
+        Dim main = ShowForm1()
+        Dim progress As Integer
+
+        Dim said = Answering(Sub() main.Button2.PerformClick(), onDialog:=
+            Sub(dialog)
+                Dim reporter = DirectCast(dialog, Form3)
+                reporter.Button1.PerformClick()
+                progress = reporter.ProgressBar1.Value
+                reporter.Close()
+            End Sub)
+
+        Assert.That(said, [Is].EqualTo({"Unable to send error report, please try again later"}))
+        Assert.That(progress, [Is].EqualTo(95))
     End Sub
 End Class

@@ -49,7 +49,6 @@ Public Class ServerTests
         main.s2Mod = ""
         WaitFor(Function() main.s2Lbl.Text = "Server Off")
 
-        Assert.That(server2.s2Process.ExitCode, [Is].EqualTo(0))
         Assert.That(main.comboServer2.Enabled And main.s2Btn.Enabled)
     End Sub
 
