@@ -30,7 +30,7 @@ Public Class Form1
     Public version As String
 
     ' --------Button Declarations-------------
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smngBtn.Click
+    Private Sub smngBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smngBtn.Click
         ' Form2 opens only when all three start buttons are enabled. The stop handlers and
         ' ServerOff are what re-enable them.
         If s1Btn.Enabled = True And s2Btn.Enabled = True And s3Btn.Enabled = True Then
@@ -73,7 +73,7 @@ Public Class Form1
         If y < comboServer3.Items.Count Then comboServer3.SelectedIndex = y
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles s1Btn.Click
+    Private Sub s1Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles s1Btn.Click
         server1.server1_start()
     End Sub
 
@@ -155,7 +155,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         SixUpdate.SixUpdate()
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -182,7 +182,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Form3.ShowDialog()
     End Sub
 

@@ -7,7 +7,7 @@ Public Class Form3
     End Sub
 
     'User types in report and presses send (mail is sent)
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The progress values below are fixed steps that show how far the handler got. No work is
         ' measured by them.
         Dim SmtpMail As New SmtpClient
