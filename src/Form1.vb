@@ -62,15 +62,15 @@ Public Class Form1
     End Sub
 
     Public Sub Update_F1()
-        Dim w As String = comboServer1.SelectedIndex
-        Dim x As String = comboServer2.SelectedIndex
-        Dim y As String = comboServer3.SelectedIndex
+        Dim s1Index As Integer = comboServer1.SelectedIndex
+        Dim s2Index As Integer = comboServer2.SelectedIndex
+        Dim s3Index As Integer = comboServer3.SelectedIndex
         ' ClearBeforeFill is set in the designer, so this replaces the ServerList rows rather than
         ' appending to them. All three combo boxes share this table and rebind to the new rows.
         Me.ServerListTableAdapter.Fill(Me.Database1DataSet1.ServerList)
-        If w < comboServer1.Items.Count Then comboServer1.SelectedIndex = w
-        If x < comboServer2.Items.Count Then comboServer2.SelectedIndex = x
-        If y < comboServer3.Items.Count Then comboServer3.SelectedIndex = y
+        If s1Index < comboServer1.Items.Count Then comboServer1.SelectedIndex = s1Index
+        If s2Index < comboServer2.Items.Count Then comboServer2.SelectedIndex = s2Index
+        If s3Index < comboServer3.Items.Count Then comboServer3.SelectedIndex = s3Index
     End Sub
 
     Private Sub s1Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles s1Btn.Click
