@@ -44,7 +44,7 @@ Public Class Form1
         ' The three combo boxes are bound to this table, so filling it can raise their
         ' SelectedIndexChanged handlers. Those handlers load the name, mod and path fields.
         Me.ServerListTableAdapter.Fill(Me.Database1DataSet1.ServerList)
-        version = Application.ProductVersion.ToString
+        version = Application.ProductVersion
         verLbl.Text = version
 
         ' -----------Initialise Labels-----------
@@ -86,9 +86,9 @@ Public Class Form1
         ' call reruns the query.
         Dim s1Row = From s As Database1DataSet1.ServerListRow In s1Data Where s.ServerID = comboServer1.SelectedValue Select s
         If Not s1Row.Any Then Exit Sub
-        s1Name = s1Row.First.ServerName.ToString
-        s1Mod = s1Row.First.ServerMod.ToString
-        s1Path = s1Row.First.ServerPath.ToString
+        s1Name = s1Row.First.ServerName
+        s1Mod = s1Row.First.ServerMod
+        s1Path = s1Row.First.ServerPath
     End Sub
 
     Private Sub comboServer2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboServer2.SelectedIndexChanged
@@ -97,9 +97,9 @@ Public Class Form1
         Dim s2Data As Database1DataSet1.ServerListDataTable = s2Adapter.GetData()
         Dim s2Row = From s As Database1DataSet1.ServerListRow In s2Data Where s.ServerID = comboServer2.SelectedValue Select s
         If Not s2Row.Any Then Exit Sub
-        s2Name = s2Row.First.ServerName.ToString
-        s2Mod = s2Row.First.ServerMod.ToString
-        s2Path = s2Row.First.ServerPath.ToString
+        s2Name = s2Row.First.ServerName
+        s2Mod = s2Row.First.ServerMod
+        s2Path = s2Row.First.ServerPath
     End Sub
 
     Private Sub comboServer3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboServer3.SelectedIndexChanged
@@ -108,9 +108,9 @@ Public Class Form1
         Dim s3Data As Database1DataSet1.ServerListDataTable = s3Adapter.GetData()
         Dim s3Row = From s As Database1DataSet1.ServerListRow In s3Data Where s.ServerID = comboServer3.SelectedValue Select s
         If Not s3Row.Any Then Exit Sub
-        s3Name = s3Row.First.ServerName.ToString
-        s3Mod = s3Row.First.ServerMod.ToString
-        s3Path = s3Row.First.ServerPath.ToString
+        s3Name = s3Row.First.ServerName
+        s3Mod = s3Row.First.ServerMod
+        s3Path = s3Row.First.ServerPath
     End Sub
     Private Sub s2Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles s2Btn.Click
         server2.server2_start()
@@ -162,9 +162,7 @@ Public Class Form1
         TimerControl.TimerActivate()
     End Sub
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim response As Object
-        response = MsgBox("Closing application will shut down ALL running servers, are you sure?", MsgBoxStyle.YesNo)
-        If response = MsgBoxResult.Yes Then
+        If MsgBox("Closing application will shut down ALL running servers, are you sure?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' Each server is stopped in its own Try, so one that is not running does not keep the
             ' others running. The form still closes after the message.
             Dim notRunning As Boolean = False

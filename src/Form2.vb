@@ -22,7 +22,7 @@ Public Class Form2
         Me.TableAdapterManager.UpdateAll(Me.Database1DataSet1)
         Form1.Update_F1()
         Me.Close()
-        My.Settings.SixupdaterPath = sixUpdateP.Text.ToString
-        My.Settings.SixupdaterModline = sixUpdateM.Text.ToString
+        My.Settings.SixupdaterPath = sixUpdateP.Text
+        My.Settings.SixupdaterModline = sixUpdateM.Text
     End Sub
 End Class

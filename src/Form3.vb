@@ -62,6 +62,6 @@ Public Class Form3
     'Set combobox to first option when form is opened (for instruction)
     Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Preselects "Program Crash" so a subject always exists when Send is pressed.
-        ComboBox1.SelectedIndex() = 0
+        ComboBox1.SelectedIndex = 0
     End Sub
 End Class

@@ -192,20 +192,11 @@ Module sixupdate
     Public Sub SixUpdate()
         'Starts six update command, doesn't disable any GUI elements as it doesn't run as long as a server.
 
-
-        Dim spath As String
-        Dim sMod As String
-
-
-        ' With default settings this runs the ruby.exe path with "-rubygems six-updater.rb".
-        spath = My.Settings.SixupdaterPath.ToString
-        sMod = My.Settings.SixupdaterModline.ToString
-
-
         Try
             ' No control is locked here, so a second press can start another updater and overwrite
             ' SixUpdateProcess.
-            SixUpdateProcess = Process.Start(spath, sMod)
+            ' With default settings this runs the ruby.exe path with "-rubygems six-updater.rb".
+            SixUpdateProcess = Process.Start(My.Settings.SixupdaterPath, My.Settings.SixupdaterModline)
 
             SixUpdateProcess.SynchronizingObject = Form1
             SixUpdateProcess.EnableRaisingEvents = True
